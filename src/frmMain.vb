@@ -1,0 +1,24 @@
+Public Class frmMain
+    Private nq As Integer
+    Dim AppPat As String = My.Application.Info.DirectoryPath
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Not AppPat.Substring(AppPat.Length - 1, 1) = "\" Then AppPat += "\"
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+    Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
+        If My.Computer.Clipboard.ContainsImage Then
+            Dim sv As Image = My.Computer.Clipboard.GetImage
+            ' Both branches name files by unpadded minute and second, so 5:07 and 0:57 both give
+            ' "57.jpg", and names repeat every hour.
+            If Me.Opt1.Checked Then
+                sv.Save("C:\" & Now.Minute & Now.Second & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Else
+                sv.Save(My.Application.Info.DirectoryPath & "\" & Now.Minute & Now.Second & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            End If
+            nq += 1
+            lblCap.Text = nq & " Shot Taken."
+            ' Clearing stops the same image from being saved again on the next one-second tick.
+            My.Computer.Clipboard.Clear()
+        End If
+    End Sub
+End Class
