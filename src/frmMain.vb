@@ -8,12 +8,10 @@ Public Class frmMain
     Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
         If My.Computer.Clipboard.ContainsImage Then
             Dim sv As Image = My.Computer.Clipboard.GetImage
-            ' Both branches name files by unpadded minute and second, so 5:07 and 0:57 both give
-            ' "57.jpg", and names repeat every hour.
             If Me.Opt1.Checked Then
-                sv.Save("C:\" & Now.Minute & Now.Second & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                sv.Save("C:\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             Else
-                sv.Save(My.Application.Info.DirectoryPath & "\" & Now.Minute & Now.Second & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                sv.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
             nq += 1
             lblCap.Text = nq & " Shot Taken."

@@ -21,15 +21,20 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub AppPathSavesEachImageAsJpegAndCountsIt()
+    Public Sub AppPathSavesEachImageAsJpegNamedByItsTimeAndCountsIt()
         Assert.Equal(FormWindowState.Minimized, stateAfterLoad)
-        CopyImage(30, 20)
-        Pump()
-        CopyImage(40, 25)
-        Pump()
-
-        Dim sizes = Shots(appPath).Select(Function(f) ReadJpegSize(f)).OrderBy(Function(s) s.Width)
-        Assert.Equal({New Size(30, 20), New Size(40, 25)}, sizes)
+        Dim saved As New List(Of String)
+        For Each size In {New Size(30, 20), New Size(40, 25)}
+            Dim before As Date = Now
+            before = before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond))
+            CopyImage(size.Width, size.Height)
+            Pump()
+            Dim shot As String = Shots(appPath).Except(saved).Single()
+            Dim taken As Date = Date.ParseExact(shot.Substring(appPath.Length), "yyyyMMddHHmmss'.jpg'", Nothing)
+            Assert.InRange(taken, before, Now)
+            Assert.Equal(size, ReadJpegSize(shot))
+            saved.Add(shot)
+        Next
         Assert.Equal("2 Shot Taken.", form.Controls("lblCap").Text)
         Assert.DoesNotContain("image/png", Xclip("-t TARGETS -o"))
     End Sub
