@@ -89,8 +89,9 @@ Public Class FrmMainTests
     ' The .jpg files whose path, as the form builds it, begins with prefix: under Mono the "\" stays
     ' in the file's name, so they lie beside the folder that prefix names.
     Private Shared Function Shots(ByVal prefix As String) As String()
-        Dim start As String = Path.GetFullPath(prefix & "x").TrimEnd("x"c)
-        Return Directory.GetFiles(Path.GetDirectoryName(start & "x"), "*.jpg").Where(Function(f) f.StartsWith(start)).ToArray()
+        Dim marker As String = Path.GetFullPath(prefix & "x")
+        Dim start As String = marker.Remove(marker.Length - 1)
+        Return Directory.GetFiles(Path.GetDirectoryName(marker), "*.jpg").Where(Function(f) f.StartsWith(start)).ToArray()
     End Function
 
     Private Sub DeleteShots()
