@@ -13,6 +13,7 @@ Public Class frmMain
             Else
                 sv.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
+            sv.Dispose()
             nq += 1
             lblCap.Text = nq & " Shot Taken."
             ' Clearing stops the same image from being saved again on the next one-second tick.
