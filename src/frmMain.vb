@@ -1,7 +1,7 @@
 Public Class frmMain
     Private nq As Integer
     Dim AppPat As String = My.Application.Info.DirectoryPath
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not AppPat.Substring(AppPat.Length - 1, 1) = "\" Then AppPat += "\"
         Me.WindowState = FormWindowState.Minimized
     End Sub
