@@ -1,5 +1,5 @@
 Public Class frmMain
-    Private nq As Integer
+    Private shotCount As Integer
     Dim AppPat As String = My.Application.Info.DirectoryPath
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not AppPat.Substring(AppPat.Length - 1, 1) = "\" Then AppPat += "\"
@@ -14,8 +14,8 @@ Public Class frmMain
                 sv.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
             sv.Dispose()
-            nq += 1
-            lblCap.Text = nq & " Shot Taken."
+            shotCount += 1
+            lblCap.Text = shotCount & " Shot Taken."
             ' Clearing stops the same image from being saved again on the next one-second tick.
             My.Computer.Clipboard.Clear()
         End If
