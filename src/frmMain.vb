@@ -1,8 +1,8 @@
 Public Class frmMain
     Private shotCount As Integer
-    Dim AppPat As String = My.Application.Info.DirectoryPath
+    Dim AppPath As String = My.Application.Info.DirectoryPath
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Not AppPat.Substring(AppPat.Length - 1, 1) = "\" Then AppPat += "\"
+        If Not AppPath.Substring(AppPath.Length - 1, 1) = "\" Then AppPath += "\"
         Me.WindowState = FormWindowState.Minimized
     End Sub
     Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
