@@ -7,13 +7,13 @@ Public Class frmMain
     End Sub
     Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
         If My.Computer.Clipboard.ContainsImage Then
-            Dim sv As Image = My.Computer.Clipboard.GetImage
+            Dim shot As Image = My.Computer.Clipboard.GetImage
             If Me.Opt1.Checked Then
-                sv.Save("C:\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                shot.Save("C:\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             Else
-                sv.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                shot.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
-            sv.Dispose()
+            shot.Dispose()
             shotCount += 1
             lblCap.Text = shotCount & " Shot Taken."
             ' Clearing stops the same image from being saved again on the next one-second tick.
