@@ -25,8 +25,8 @@ Partial Class frmMain
         Me.components = New System.ComponentModel.Container()
         Me.lblCap = New System.Windows.Forms.Label()
         Me.tmrMain = New System.Windows.Forms.Timer(Me.components)
-        Me.Opt1 = New System.Windows.Forms.RadioButton()
-        Me.Opt2 = New System.Windows.Forms.RadioButton()
+        Me.optCDrive = New System.Windows.Forms.RadioButton()
+        Me.optAppPath = New System.Windows.Forms.RadioButton()
         Me.SuspendLayout()
         '
         'lblCap
@@ -43,35 +43,35 @@ Partial Class frmMain
         Me.tmrMain.Enabled = True
         Me.tmrMain.Interval = 1000
         '
-        'Opt1
+        'optCDrive
         '
-        Me.Opt1.AutoSize = True
-        Me.Opt1.Location = New System.Drawing.Point(8, 33)
-        Me.Opt1.Name = "Opt1"
-        Me.Opt1.Size = New System.Drawing.Size(40, 17)
-        Me.Opt1.TabIndex = 1
-        Me.Opt1.Text = "C:\"
-        Me.Opt1.UseVisualStyleBackColor = True
+        Me.optCDrive.AutoSize = True
+        Me.optCDrive.Location = New System.Drawing.Point(8, 33)
+        Me.optCDrive.Name = "optCDrive"
+        Me.optCDrive.Size = New System.Drawing.Size(40, 17)
+        Me.optCDrive.TabIndex = 1
+        Me.optCDrive.Text = "C:\"
+        Me.optCDrive.UseVisualStyleBackColor = True
         '
-        'Opt2
+        'optAppPath
         '
-        Me.Opt2.AutoSize = True
-        Me.Opt2.Checked = True
-        Me.Opt2.Location = New System.Drawing.Point(155, 33)
-        Me.Opt2.Name = "Opt2"
-        Me.Opt2.Size = New System.Drawing.Size(69, 17)
-        Me.Opt2.TabIndex = 2
-        Me.Opt2.TabStop = True
-        Me.Opt2.Text = "App Path"
-        Me.Opt2.UseVisualStyleBackColor = True
+        Me.optAppPath.AutoSize = True
+        Me.optAppPath.Checked = True
+        Me.optAppPath.Location = New System.Drawing.Point(155, 33)
+        Me.optAppPath.Name = "optAppPath"
+        Me.optAppPath.Size = New System.Drawing.Size(69, 17)
+        Me.optAppPath.TabIndex = 2
+        Me.optAppPath.TabStop = True
+        Me.optAppPath.Text = "App Path"
+        Me.optAppPath.UseVisualStyleBackColor = True
         '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(234, 56)
-        Me.Controls.Add(Me.Opt2)
-        Me.Controls.Add(Me.Opt1)
+        Me.Controls.Add(Me.optAppPath)
+        Me.Controls.Add(Me.optCDrive)
         Me.Controls.Add(Me.lblCap)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -83,7 +83,7 @@ Partial Class frmMain
     End Sub
     Friend WithEvents lblCap As System.Windows.Forms.Label
     Friend WithEvents tmrMain As System.Windows.Forms.Timer
-    Friend WithEvents Opt1 As System.Windows.Forms.RadioButton
-    Friend WithEvents Opt2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optCDrive As System.Windows.Forms.RadioButton
+    Friend WithEvents optAppPath As System.Windows.Forms.RadioButton
 
 End Class

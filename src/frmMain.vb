@@ -8,7 +8,7 @@ Public Class frmMain
     Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
         If My.Computer.Clipboard.ContainsImage Then
             Dim shot As Image = My.Computer.Clipboard.GetImage
-            If Me.Opt1.Checked Then
+            If Me.optCDrive.Checked Then
                 shot.Save("C:\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             Else
                 shot.Save(My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)

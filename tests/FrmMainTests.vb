@@ -41,7 +41,7 @@ Public Class FrmMainTests
 
     <Fact>
     Public Sub CDriveChosenSavesUnderCDrivePath()
-        CType(form.Controls("Opt1"), RadioButton).Checked = True
+        CType(form.Controls("optCDrive"), RadioButton).Checked = True
         CopyImage(30, 20)
         Pump()
 
